@@ -33,10 +33,12 @@ namespace CSharpTools.Tests
         }
 
         [Fact]
-        public void IsNumericPrintsTrueForANumber() => Assert.Equal("True" + Environment.NewLine, Run("IsNumeric", "100"));
+        public void IsNumericPrintsTrueForANumber() =>
+            Assert.Equal("True" + Environment.NewLine, Run("IsNumeric", "100"));
 
         [Fact]
-        public void IsNumericPrintsFalseForText() => Assert.Equal("False" + Environment.NewLine, Run("IsNumeric", "12 apples"));
+        public void IsNumericPrintsFalseForText() =>
+            Assert.Equal("False" + Environment.NewLine, Run("IsNumeric", "12 apples"));
 
         [Fact]
         public void IsNumericPrintsHelpForAnEmptyCommandLine() => AssertHelp("IsNumeric");
