@@ -8,19 +8,19 @@ namespace LCase {
         
         [System.STAThread]
         public static void Main() {
-            string a;
+            string commandLine;
             // Appending "" turns a null from Interaction.Command() into an empty string, so the
             // comparison and ToLower below never see null.
-            a = (Interaction.Command() + "");
+            commandLine = (Interaction.Command() + "");
             // Text comparison, not case-insensitive; only a completely empty command line shows
             // help, while spaces alone still get printed.
-            if ((Operators.CompareString(a, "", false) == 0)) {
+            if ((Operators.CompareString(commandLine, "", false) == 0)) {
                 HelpMsg();
                 return;
             }
             // ToLower uses the current culture's casing rules.
-            a = a.ToLower();
-            System.Console.WriteLine(a);
+            commandLine = commandLine.ToLower();
+            System.Console.WriteLine(commandLine);
         }
         
         public static void HelpMsg() {
