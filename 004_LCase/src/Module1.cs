@@ -11,10 +11,10 @@ namespace LCase {
             string commandLine;
             // Appending "" turns a null from Interaction.Command() into an empty string, so the
             // comparison and ToLower below never see null.
-            commandLine = (Interaction.Command() + "");
+            commandLine = Interaction.Command() + "";
             // Text comparison, not case-insensitive; only a completely empty command line shows
             // help, while spaces alone still get printed.
-            if ((Operators.CompareString(commandLine, "", false) == 0)) {
+            if (Operators.CompareString(commandLine, "", false) == 0) {
                 HelpMsg();
                 return;
             }
